@@ -157,16 +157,16 @@ Public Class Form1
         ContextMenuStrip1.Items.Clear()
         Do While d1 < d2
             ss1 = ConvertToYid(DateToHeb(d1))
-            ' The entry text is a slice of the ConvertToYid output: after the first space, minus
-            ' the tail. lblMonth uses the same slice, so both must change together. Tag keeps d1
-            ' for the click handler.
+            ' The entry text is a slice of the ConvertToYid output of the month's 1st: after the
+            ' first space, minus the tail. Tag keeps d1 for the click handler.
             ContextMenuStrip1.Items.Add(Trim(Mid(ss1, InStr(ss1, " ") + 1, Len(ss1) - 6)), Nothing, AddressOf ContextMenuStrip1_ItemClicked).Tag = d1
             ' The next month starts MyHD days after this month's first date.
             d1 = DateAdd(DateInterval.Day, MyHD(d1), FirstEDateOfHebrewMonth(d1))
 
         Loop
         ss1 = ConvertToYid(DateToHeb(d))
-        lblMonth.Text = Trim(Mid(ss1, InStr(ss1, " ") + 1, Len(ss1) - 6))
+        ' The month lies between the first space, after the day, and the last, before the year.
+        lblMonth.Text = Trim(Mid(ss1, InStr(ss1, " ") + 1, InStrRev(ss1, " ") - InStr(ss1, " ")))
         ContextMenuStrip2.Items.Clear()
         ' Ten backward steps, then 20 forward steps of 400 days, put the year of d inside the list
         ' rather than at its start.

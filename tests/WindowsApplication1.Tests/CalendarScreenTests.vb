@@ -97,4 +97,15 @@ Public Class CalendarScreenTests
             Assert.Equal(Letters((year + 3) Mod 1000), f.lblYear.Text)
         End Using
     End Sub
+
+    <Fact>
+    Sub MonthLabelHoldsTheMonthAloneOnTwoLetterDays()
+        Using f = Shown()
+            ShowDate(f, New Date(2026, 12, 25))
+            Assert.Equal("טו טבת תשפז", f.txthd.Text)
+            Assert.Equal("טבת", f.lblMonth.Text)
+            ShowDate(f, Hebrew.ToDateTime(5787, 7, 20, 0, 0, 0, 0))
+            Assert.Equal("אדר ב", f.lblMonth.Text)
+        End Using
+    End Sub
 End Class
