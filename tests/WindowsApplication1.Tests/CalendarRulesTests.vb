@@ -21,9 +21,7 @@ Public Class CalendarRulesTests
         Dim d As Date = New Date(2023, 9, 1)
         Do While d <= New Date(2027, 10, 15)
             GregToHeb(d, year, month, day)
-            Dim hebrewMonth As Integer = Hebrew.GetMonth(d)
-            If Not Hebrew.IsLeapYear(Hebrew.GetYear(d)) AndAlso hebrewMonth >= 6 Then hebrewMonth += 1
-            Assert.Equal({Hebrew.GetYear(d), hebrewMonth, Hebrew.GetDayOfMonth(d)}, {CInt(year), CInt(month), CInt(day)})
+            Assert.Equal({Hebrew.GetYear(d), MonthNumber(d), Hebrew.GetDayOfMonth(d)}, {CInt(year), CInt(month), CInt(day)})
             Assert.Equal(d, HebToGreg(year, month, day))
             d = d.AddDays(1)
         Loop

@@ -12,12 +12,16 @@ Module FormDriver
         Return s.Replace(" ", "").Replace("יה", "טו").Replace("יו", "טז")
     End Function
 
-    Function HebrewMonthName(ByVal d As Date) As String
-        Dim leap As Boolean = Hebrew.IsLeapYear(Hebrew.GetYear(d))
+    ''' <summary>d's month in the program's numbering: 1 to 13 in every year, with 7 for Adar or Adar B.</summary>
+    Function MonthNumber(ByVal d As Date) As Integer
         Dim m As Integer = Hebrew.GetMonth(d)
-        If leap AndAlso m = 7 Then Return "אדר ב"
-        If Not leap AndAlso m >= 6 Then m += 1
-        Return {"תשרי", "חשון", "כסליו", "טבת", "שבט", "אדר א", "אדר", "ניסן", "אייר", "סיון", "תמוז", "אב", "אלול"}(m - 1)
+        If Not Hebrew.IsLeapYear(Hebrew.GetYear(d)) AndAlso m >= 6 Then m += 1
+        Return m
+    End Function
+
+    Function HebrewMonthName(ByVal d As Date) As String
+        If Hebrew.IsLeapYear(Hebrew.GetYear(d)) AndAlso MonthNumber(d) = 7 Then Return "אדר ב"
+        Return {"תשרי", "חשון", "כסליו", "טבת", "שבט", "אדר א", "אדר", "ניסן", "אייר", "סיון", "תמוז", "אב", "אלול"}(MonthNumber(d) - 1)
     End Function
 
     Function HebrewDate(ByVal d As Date) As String
