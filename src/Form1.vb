@@ -157,9 +157,9 @@ Public Class Form1
         ContextMenuStrip1.Items.Clear()
         Do While d1 < d2
             ss1 = ConvertToYid(DateToHeb(d1))
-            ' The entry text is a slice of the ConvertToYid output of the month's 1st: after the
-            ' first space, minus the tail. Tag keeps d1 for the click handler.
-            ContextMenuStrip1.Items.Add(Trim(Mid(ss1, InStr(ss1, " ") + 1, Len(ss1) - 6)), Nothing, AddressOf ContextMenuStrip1_ItemClicked).Tag = d1
+            ' The entry text is the month in the ConvertToYid output of the month's 1st: between
+            ' the first space and the last. Tag keeps d1 for the click handler.
+            ContextMenuStrip1.Items.Add(Trim(Mid(ss1, InStr(ss1, " ") + 1, InStrRev(ss1, " ") - InStr(ss1, " "))), Nothing, AddressOf ContextMenuStrip1_ItemClicked).Tag = d1
             ' The next month starts MyHD days after this month's first date.
             d1 = DateAdd(DateInterval.Day, MyHD(d1), FirstEDateOfHebrewMonth(d1))
 
@@ -179,12 +179,14 @@ Public Class Form1
 
         For i = 1 To 20
 
-            ' The last 4 characters of the ConvertToYid text are taken as the year.
-            ContextMenuStrip2.Items.Add(Trim(Strings.Right(ConvertToYid(DateToHeb(d1)), 4)), Nothing, AddressOf ContextMenuStrip2_ItemClicked).Tag = d1
+            ' The year is the ConvertToYid text after its last space.
+            ss1 = ConvertToYid(DateToHeb(d1))
+            ContextMenuStrip2.Items.Add(Trim(Mid(ss1, InStrRev(ss1, " ") + 1)), Nothing, AddressOf ContextMenuStrip2_ItemClicked).Tag = d1
             d1 = d1.AddDays(400)
             d1 = MyHyD(d1)
         Next
-        lblYear.Text = Trim(Strings.Right(ConvertToYid(DateToHeb(d)), 4))
+        ss1 = ConvertToYid(DateToHeb(d))
+        lblYear.Text = Trim(Mid(ss1, InStrRev(ss1, " ") + 1))
 
         ' SelectedItem is Nothing until the user picks a city, because the designer only sets
         ' Text. Until then Fin2 takes the Else branch.

@@ -108,4 +108,16 @@ Public Class CalendarScreenTests
             Assert.Equal("אדר ב", f.lblMonth.Text)
         End Using
     End Sub
+
+    <Fact>
+    Sub TwoLetterYearFillsTheYearLabelAndMenusWhole()
+        Using f = Shown()
+            ShowYear(f, 5800)
+            Assert.Equal(Hebrew.ToDateTime(5800, 1, 1, 0, 0, 0, 0), ShownDate(f))
+            Assert.Equal("תת", f.lblYear.Text)
+            Dim months = f.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().Select(Function(item) item.Text)
+            Assert.Equal({"תשרי", "חשון", "כסליו", "טבת", "שבט", "אדר", "ניסן", "אייר", "סיון", "תמוז", "אב", "אלול"}, months)
+            Assert.Equal("תת", f.ContextMenuStrip2.Items(11).Text)
+        End Using
+    End Sub
 End Class
