@@ -163,7 +163,7 @@ Module Module1
         ' length.
         MoL = 29 + (13753 / 25920)
         LoT = MoL * 12.368421052631579
-        RD = CLng(dGreg.ToOADate - #1/1/1900#.ToOADate)
+        RD = CLng(dGreg.Date.ToOADate - #1/1/1900#.ToOADate)
         RD = RD + 2067025
 
         ' This estimate can be off by a year either way. The loops below step until
@@ -190,7 +190,7 @@ Module Module1
 
         dTishrei1 = Tishrei1(nYearH)
 
-        RD = CLng(dGreg.ToOADate - dTishrei1.ToOADate)
+        RD = CLng(dGreg.Date.ToOADate - dTishrei1.ToOADate)
         nDaysInYear = LengthOfYear(nYearH)
         cK = ((nDaysInYear = 353) Or (nDaysInYear = 383))
         cM = ((nDaysInYear = 355) Or (nDaysInYear = 385))

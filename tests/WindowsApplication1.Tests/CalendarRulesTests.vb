@@ -23,6 +23,7 @@ Public Class CalendarRulesTests
             GregToHeb(d, year, month, day)
             Assert.Equal({Hebrew.GetYear(d), MonthNumber(d), Hebrew.GetDayOfMonth(d)}, {CInt(year), CInt(month), CInt(day)})
             Assert.Equal(d, HebToGreg(year, month, day))
+            Assert.Equal(DateToHeb(d), DateToHeb(d.AddHours(18)))
             d = d.AddDays(1)
         Loop
     End Sub
