@@ -11,8 +11,8 @@ Module Module2
     ''' three year digits are written. Example: "Tishrei 15 5784" gives "טו תשרי תשפד".
     ''' </summary>
     Function ConvertToYid(ByVal strHEDate As String) As String
-        Dim HEYear, HEDay
-        Dim strHEDay1, strHEDay2, strHEMo, strHEYear1, strHEYear2, strHEYear3, strHETens As Object
+        Dim HEDay, HEYear
+        Dim strHEYear1, strHEYear2, strHEMo, strHEDay, strHEDay1, strHEYear3, strHEDay2 As Object
         Dim HODate
 
         HODate = ""
@@ -59,33 +59,32 @@ Module Module2
         End If
 
         tmpyear = Right(strHEDate, 3)
-        strHEDay1 = HebrewOnes(Right(tmpyear, 1))
-        strHEDay2 = HebrewTens(Mid(tmpyear, 2, 1))
+        strHEYear1 = HebrewOnes(Right(tmpyear, 1))
+        strHEYear2 = HebrewTens(Mid(tmpyear, 2, 1))
         strHEYear3 = HebrewHundreds(Left(tmpyear, 1))
-        ' strHEYear1 actually holds the day of the month, and HEYear below holds its letters.
-        strHEYear1 = Trim(Mid(Right(strHEDate, 7), 1, 2))
-        If Len(strHEYear1) <> 1 Then
-            strHEYear2 = HebrewOnes(Mid(strHEYear1, 2, 1))
-            strHETens = HebrewTens(Left(strHEYear1, 1))
+        strHEDay = Trim(Mid(Right(strHEDate, 7), 1, 2))
+        If Len(strHEDay) <> 1 Then
+            strHEDay1 = HebrewOnes(Mid(strHEDay, 2, 1))
+            strHEDay2 = HebrewTens(Left(strHEDay, 1))
         Else
-            strHETens = ""
-            strHEYear2 = HebrewOnes(strHEYear1)
-        End If
-        HEYear = strHETens & strHEYear2
-        ' The values 15 and 16 are written as 9+6 and 9+7 rather than 10+5 and 10+6.
-        If HEYear = "יה" Then
-            HEYear = "טו"
-        End If
-        If HEYear = "יו" Then
-            HEYear = "טז"
+            strHEDay2 = ""
+            strHEDay1 = HebrewOnes(strHEDay)
         End If
         HEDay = strHEDay2 & strHEDay1
-        ' The same rewriting applies to the last two digits of the year.
+        ' The values 15 and 16 are written as 9+6 and 9+7 rather than 10+5 and 10+6.
         If HEDay = "יה" Then
             HEDay = "טו"
         End If
         If HEDay = "יו" Then
             HEDay = "טז"
+        End If
+        HEYear = strHEYear2 & strHEYear1
+        ' The same rewriting applies to the last two digits of the year.
+        If HEYear = "יה" Then
+            HEYear = "טו"
+        End If
+        If HEYear = "יו" Then
+            HEYear = "טז"
         End If
         strHEMo = Trim(Mid(strHEDate, 1, Len(strHEDate) - 7))
         Select Case strHEMo
@@ -118,7 +117,7 @@ Module Module2
             Case "Elul"
                 HODate = "אלול"
         End Select
-        ConvertToYid = HEYear & " " & HODate & " " & strHEYear3 & HEDay
+        ConvertToYid = HEDay & " " & HODate & " " & strHEYear3 & HEYear
     End Function
 
     ''' <summary>
