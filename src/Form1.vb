@@ -84,7 +84,7 @@ Public Class Form1
         ' Sunday is 1 and Saturday is 7, which is also the cell index of day 1. A 30-day month
         ' starting on Saturday ends in cell 36, the last button.
         Dim Emonth As Integer = Weekday(v1stHebD, FirstDayOfWeek.Sunday)
-        Dim HebDays As Integer = MyHD(d)
+        Dim HebDays As Integer = DaysInHebrewMonth(d)
         Dim FirstHebD As Integer = 1
 
         Dim eng As Integer
@@ -147,12 +147,12 @@ Public Class Form1
     End Function
 
     Sub Fin()
-        Dim d1 As Date = MyHyD(d)
+        Dim d1 As Date = FirstEDateOfHebrewYear(d)
         ' 400 days is more than the longest Hebrew year (385 days), so the span reaches past the
         ' year of d.
         Dim d2 As Date = d1.AddDays(400)
 
-        d2 = MyHyD(d2)
+        d2 = FirstEDateOfHebrewYear(d2)
         Dim ss1 As String
         ContextMenuStrip1.Items.Clear()
         Do While d1 < d2
@@ -160,8 +160,8 @@ Public Class Form1
             ' The entry text is the month in the ConvertToYid output of the month's 1st: between
             ' the first space and the last. Tag keeps d1 for the click handler.
             ContextMenuStrip1.Items.Add(Trim(Mid(ss1, InStr(ss1, " ") + 1, InStrRev(ss1, " ") - InStr(ss1, " "))), Nothing, AddressOf ContextMenuStrip1_ItemClicked).Tag = d1
-            ' The next month starts MyHD days after this month's first date.
-            d1 = DateAdd(DateInterval.Day, MyHD(d1), FirstEDateOfHebrewMonth(d1))
+            ' The next month starts DaysInHebrewMonth(d1) days after this month's first date.
+            d1 = DateAdd(DateInterval.Day, DaysInHebrewMonth(d1), FirstEDateOfHebrewMonth(d1))
 
         Loop
         ss1 = ConvertToYid(DateToHeb(d))
@@ -170,10 +170,10 @@ Public Class Form1
         ContextMenuStrip2.Items.Clear()
         ' Ten backward steps, then 20 forward steps of 400 days, put the year of d inside the list
         ' rather than at its start.
-        d1 = MyHyD(d).AddDays(-1)
+        d1 = FirstEDateOfHebrewYear(d).AddDays(-1)
         For i = 1 To 10
-            d1 = MyHyD(d1).AddDays(-1)
-            d1 = MyHyD(d1)
+            d1 = FirstEDateOfHebrewYear(d1).AddDays(-1)
+            d1 = FirstEDateOfHebrewYear(d1)
         Next
 
 
@@ -183,7 +183,7 @@ Public Class Form1
             ss1 = ConvertToYid(DateToHeb(d1))
             ContextMenuStrip2.Items.Add(Trim(Mid(ss1, InStrRev(ss1, " ") + 1)), Nothing, AddressOf ContextMenuStrip2_ItemClicked).Tag = d1
             d1 = d1.AddDays(400)
-            d1 = MyHyD(d1)
+            d1 = FirstEDateOfHebrewYear(d1)
         Next
         ss1 = ConvertToYid(DateToHeb(d))
         lblYear.Text = Trim(Mid(ss1, InStrRev(ss1, " ") + 1))
@@ -251,7 +251,7 @@ Public Class Form1
         ' length minus one then reaches its 1st. For example, on the 12th after a 30-day month:
         ' back 12, then back 29.
         v1stHebD = DateAdd(DateInterval.Day, -Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)), d)
-        d = DateAdd(DateInterval.Day, -MyHD(v1stHebD) + 1, v1stHebD)
+        d = DateAdd(DateInterval.Day, -DaysInHebrewMonth(v1stHebD) + 1, v1stHebD)
 
         Call sCalc()
     End Sub
@@ -260,7 +260,7 @@ Public Class Form1
         v1stHebD = DateAdd(DateInterval.Day, -Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)) + 1, d)
         ' Jumps to the 1st of the next month: d + (length - day + 1). For example, day 12 of a
         ' 29-day month moves 18 days.
-        d = DateAdd(DateInterval.Day, MyHD(d) - Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)) + 1, d)
+        d = DateAdd(DateInterval.Day, DaysInHebrewMonth(d) - Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)) + 1, d)
 
         Call sCalc()
     End Sub
@@ -415,16 +415,16 @@ Public Class Form1
    
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        d = MyHyD(d).AddDays(-1)
-        d = MyHyD(d)
+        d = FirstEDateOfHebrewYear(d).AddDays(-1)
+        d = FirstEDateOfHebrewYear(d)
 
 
         Call sCalc()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        d = MyHyD(d).AddDays(400)
-        d = MyHyD(d)
+        d = FirstEDateOfHebrewYear(d).AddDays(400)
+        d = FirstEDateOfHebrewYear(d)
 
         Call sCalc()
     End Sub

@@ -125,7 +125,7 @@ Module Module2
     ''' one fails with error 13, and answers with the day before the failing one. Example: February
     ''' 2024 fails at 30, giving 29. Any other error returns 0.
     ''' </summary>
-    Function MyD(ByVal d As Date) As Integer
+    Function DaysInMonth(ByVal d As Date) As Integer
         On Error GoTo L1
         Dim dm As Integer
         Dim lx As Integer
@@ -137,7 +137,7 @@ Module Module2
         End While
 L1:
         If Err.Number = 13 Then
-            MyD = dm - 1
+            DaysInMonth = dm - 1
             Exit Function
         End If
         On Error GoTo 0
@@ -148,7 +148,7 @@ L1:
     ''' reads as day 1. Because dm ends one past the last day of the month, 1 is subtracted at the
     ''' end.
     ''' </summary>
-    Function MyHD(ByVal d As Date) As Integer
+    Function DaysInHebrewMonth(ByVal d As Date) As Integer
         Dim dm, dm1 As Integer
         dm = 26
         dm1 = Trim(Mid(Right(DateToHeb(d), 7), 1, 2))
@@ -164,23 +164,23 @@ L1:
             d = DateAdd(DateInterval.Day, 1, d)
             dm = dm + 1
         End While
-        MyHD = dm - 1
+        DaysInHebrewMonth = dm - 1
     End Function
 
     ''' <summary>
     ''' Returns 1 Tishrei of d's Hebrew year. It steps back until a date reads as the previous year,
     ''' then adds 2, because the pointer is already one day before that date.
     ''' </summary>
-    Function MyHyD(ByVal d As Date) As Date
+    Function FirstEDateOfHebrewYear(ByVal d As Date) As Date
         Dim dheb As String
         Dim nYear As Integer
         dheb = Right(DateToHeb(d), 4)
-        MyHyD = d
+        FirstEDateOfHebrewYear = d
         While nYear <> dheb - 1
-            nYear = Right(DateToHeb(MyHyD), 4)
-            MyHyD = DateAdd(DateInterval.Day, -1, MyHyD)
+            nYear = Right(DateToHeb(FirstEDateOfHebrewYear), 4)
+            FirstEDateOfHebrewYear = DateAdd(DateInterval.Day, -1, FirstEDateOfHebrewYear)
         End While
-        MyHyD = DateAdd(DateInterval.Day, 2, MyHyD)
+        FirstEDateOfHebrewYear = DateAdd(DateInterval.Day, 2, FirstEDateOfHebrewYear)
     End Function
 
     Function FirstEDateOfHebrewMonth(ByVal d As Date) As Date

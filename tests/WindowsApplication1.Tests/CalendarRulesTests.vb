@@ -50,11 +50,11 @@ Public Class CalendarRulesTests
         For month As Integer = 1 To 13
             Dim first As Date = Hebrew.ToDateTime(5787, month, 1, 0, 0, 0, 0)
             Dim days As Integer = Hebrew.GetDaysInMonth(5787, month)
-            Assert.Equal(days, MyHD(first))
-            Assert.Equal(days, MyHD(first.AddDays(14)))
-            Assert.Equal(New Date(2026, 9, 12), MyHyD(first.AddDays(14)))
+            Assert.Equal(days, DaysInHebrewMonth(first))
+            Assert.Equal(days, DaysInHebrewMonth(first.AddDays(14)))
+            Assert.Equal(New Date(2026, 9, 12), FirstEDateOfHebrewYear(first.AddDays(14)))
         Next
-        Assert.Equal(New Date(2026, 9, 12), MyHyD(New Date(2026, 9, 12)))
-        Assert.Equal(New Date(2025, 9, 23), MyHyD(New Date(2026, 9, 11)))
+        Assert.Equal(New Date(2026, 9, 12), FirstEDateOfHebrewYear(New Date(2026, 9, 12)))
+        Assert.Equal(New Date(2025, 9, 23), FirstEDateOfHebrewYear(New Date(2026, 9, 11)))
     End Sub
 End Class
