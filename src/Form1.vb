@@ -66,7 +66,7 @@ Public Class Form1
         End If
 
 
-        Dim AtH
+        Dim DayLetters
         Dim byTen
         Dim byOne
         ' All 36 cells are reset and hidden first, so cells left over from a longer month or
@@ -83,32 +83,32 @@ Public Class Form1
         v1stHebD = DateAdd(DateInterval.Day, -Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)) + 1, d)
         ' Sunday is 1 and Saturday is 7, which is also the cell index of day 1. A 30-day month
         ' starting on Saturday ends in cell 36, the last button.
-        Dim Emonth As Integer = Weekday(v1stHebD, FirstDayOfWeek.Sunday)
+        Dim FirstWeekday As Integer = Weekday(v1stHebD, FirstDayOfWeek.Sunday)
         Dim HebDays As Integer = DaysInHebrewMonth(d)
-        Dim FirstHebD As Integer = 1
+        Dim HebD As Integer = 1
 
-        Dim eng As Integer
-        For eng = Emonth To HebDays + Emonth - 1
+        Dim cell As Integer
+        For cell = FirstWeekday To HebDays + FirstWeekday - 1
             ' Day numbers are at most 30, so they have at most two digits. For 10, 20 and 30 the
             ' ones digit is 0 and maps to the empty entry.
-            If FirstHebD > 9 Then
-                byOne = HebrewOnes(Mid(FirstHebD, 2, 1))
-                byTen = HebrewTens(Strings.Left(FirstHebD, 1))
+            If HebD > 9 Then
+                byOne = HebrewOnes(Mid(HebD, 2, 1))
+                byTen = HebrewTens(Strings.Left(HebD, 1))
             Else
                 byTen = ""
-                byOne = HebrewOnes(FirstHebD)
+                byOne = HebrewOnes(HebD)
 
             End If
 
-            AtH = byTen & byOne
+            DayLetters = byTen & byOne
             ' By Hebrew numeral custom, 15 and 16 are written as 9+6 and 9+7, not 10+5 and 10+6.
-            If AtH = "יה" Then AtH = "טו"
-            If AtH = "יו" Then AtH = "טז"
+            If DayLetters = "יה" Then DayLetters = "טו"
+            If DayLetters = "יו" Then DayLetters = "טז"
 
-            Me.Controls("cmd" & eng).Text = AtH
-            Me.Controls("cmd" & eng).Visible = True
+            Me.Controls("cmd" & cell).Text = DayLetters
+            Me.Controls("cmd" & cell).Visible = True
 
-            FirstHebD = FirstHebD + 1
+            HebD = HebD + 1
         Next
         txtd.Text = d
         txthd.Text = ConvertToYid(DateToHeb(d))
@@ -116,7 +116,7 @@ Public Class Form1
 
         ' The cell of d is the days since the 1st plus the weekday of the 1st. For example, with
         ' the 1st on Tuesday (3) and d on the 5th, 4 + 3 gives cell 7.
-        CD = d.ToOADate - v1stHebD.ToOADate + Emonth
+        CD = d.ToOADate - v1stHebD.ToOADate + FirstWeekday
 
         Me.Controls("cmd" & CD).BackColor = Color.Blue
         Me.Controls("cmd" & CD).ForeColor = Color.White
@@ -135,11 +135,11 @@ Public Class Form1
 
         Call MyNotSelectedDate(i)
         v1stHebD = DateAdd(DateInterval.Day, -Trim(Mid(Strings.Right(DateToHeb(d), 7), 1, 2)) + 1, d)
-        Dim Emonth As Integer = Weekday(v1stHebD)
+        Dim FirstWeekday As Integer = Weekday(v1stHebD)
 
         ' For example, with the 1st on Tuesday (3) and i = 7, this is the 1st plus 4 days, the
         ' 5th.
-        d = DateAdd(DateInterval.Day, -Emonth, DateAdd(DateInterval.Day, i, v1stHebD))
+        d = DateAdd(DateInterval.Day, -FirstWeekday, DateAdd(DateInterval.Day, i, v1stHebD))
         txtd.Text = d
         txthd.Text = ConvertToYid(DateToHeb(d))
         Fin()
@@ -189,11 +189,11 @@ Public Class Form1
         lblYear.Text = Trim(Mid(ss1, InStrRev(ss1, " ") + 1))
 
         ' SelectedItem is Nothing until the user picks a city, because the designer only sets
-        ' Text. Until then Fin2 takes the Else branch.
-        Fin2(cmbCity.SelectedItem)
+        ' Text. Until then ShowZmanim takes the Else branch.
+        ShowZmanim(cmbCity.SelectedItem)
 
     End Sub
-    Sub Fin2(ByVal City As String)
+    Sub ShowZmanim(ByVal City As String)
         Dim Z As Zmanim
         If City = "וויליאמסבורג" Then
             ' Latitude, longitude and a fixed UTC offset of -5 hours.
@@ -432,7 +432,7 @@ Public Class Form1
     
     Private Sub cmbCity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCity.SelectedIndexChanged
         ' Only the times depend on the city, so the grid is not redrawn.
-        Call Fin2(cmbCity.SelectedItem)
+        Call ShowZmanim(cmbCity.SelectedItem)
     End Sub
 
     Private Sub lblMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMonth.Click
