@@ -168,7 +168,7 @@ Module Module1
 
         ' This estimate can be off by a year either way. The loops below step until
         ' Tishrei1(nYearH) <= dGreg < Tishrei1(nYearH + 1).
-        nYearH = CLng((Int((RD) / LoT)) + 1)
+        nYearH = Int(RD / LoT) + 1
 
         dTishrei1 = Tishrei1(nYearH)
 
@@ -272,12 +272,10 @@ Module Module1
     End Function
 
     Function TodayHeb()
-        Dim nDate As Date
         Dim nYear As Long
         Dim nMonth As Long
         Dim nDH As Long
-        nDate = Today
-        GregToHeb(nDate, nYear, nMonth, nDH)
+        GregToHeb(Today, nYear, nMonth, nDH)
         TodayHeb = FormatDateH(nYear, nMonth, nDH)
     End Function
 
@@ -286,7 +284,6 @@ Module Module1
         Dim nYear As Long
         Dim nMonth As Long
         Dim nDH As Long
-        dDate = CType(dDate, Date)
         GregToHeb(dDate, nYear, nMonth, nDH)
         DateToHeb = FormatDateH(nYear, nMonth, nDH)
     End Function

@@ -185,7 +185,7 @@ L1:
 
     Function FirstEDateOfHebrewMonth(ByVal d As Date) As Date
         ' Example: on Hebrew day 15, this moves d back 14 days.
-        FirstEDateOfHebrewMonth = DateAdd(DateInterval.Day, -CDbl(Trim(Mid(Right(DateToHeb(d), 7), 1, 2))) + 1, d)
+        FirstEDateOfHebrewMonth = DateAdd(DateInterval.Day, -Trim(Mid(Right(DateToHeb(d), 7), 1, 2)) + 1, d)
     End Function
 
 End Module
